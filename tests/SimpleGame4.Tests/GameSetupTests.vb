@@ -1,0 +1,68 @@
+Public Class GameSetupTests
+
+    <Fact>
+    Public Sub OkSavesTheSetupLineThatIsLoadedBack()
+        Dim strFolder As String = NewStorageFolder()
+        Dim frm As New frmGameConfiguration
+        frm.Show()
+        frm.txtNoOfButtons.Text = "3"
+        frm.txtGameTime.Text = "2"
+        frm.txtSpeed.Text = "4"
+        frm.dgv2.Rows(2).Cells(2).Value = "l"
+        frm.dgv2.Rows(2).Cells(3).Value = "70"
+        frm.dgv2.Rows(2).Cells(6).Value = "5"
+        frm.btnOK.PerformClick()
+
+        Dim strLine As String = File.ReadAllText(strFolder & "/Data/SAG4_Setup.txt")
+        Assert.StartsWith("3,2,4,True,-1,,1;", strLine)
+        Assert.Contains(":3;" & Color.Green.ToArgb() & ";L;70;60;20;5;1:", strLine)
+
+        buttons(2).st_Size = "S"
+        intNoOfButtons = 1
+        ReadSetupFile()
+        Assert.Equal(3, intNoOfButtons)
+        Assert.Equal(2, intTimeOfGame)
+        Assert.Equal(4, intSpeed)
+        Assert.Equal("L", buttons(2).st_Size)
+        Assert.Equal(70, buttons(2).st_TmrInterval)
+        Assert.Equal(New Point(5, 1), buttons(2).st_direction)
+
+        frm = New frmGameConfiguration
+        frm.Show()
+        Assert.Equal("L", frm.dgv2.Rows(2).Cells(2).Value)
+        Assert.Equal("3", frm.txtNoOfButtons.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OkReportsEveryBadRowAndSavesNothing()
+        Dim strFolder As String = NewStorageFolder()
+        Dim frm As New frmGameConfiguration
+        frm.Show()
+        frm.dgv2.Rows(0).Cells(2).Value = "Q"
+        frm.dgv2.Rows(4).Cells(3).Value = "0"
+
+        Dim seen = Answering(Sub() frm.btnOK.PerformClick(), ClickOn("OK"))
+
+        Assert.Contains("Row 1 Button size is incorrect", seen(0))
+        Assert.Contains("Row 5 Timer interval must not be zero", seen(0))
+        Assert.False(File.Exists(strFolder & "/Data/SAG4_Setup.txt"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ALineOfAnotherFormIsLeftAloneByTheReaderAndDeletedBySetup()
+        Dim strFolder As String = NewStorageFolder()
+        File.WriteAllText(strFolder & "/Data/SAG4_Setup.txt", "3,2,4")
+        intNoOfButtons = 5
+        ReadSetupFile()
+        Assert.Equal(5, intNoOfButtons)
+
+        Dim frm As New frmGameConfiguration
+        Dim seen = Answering(Sub() frm.Show(), ClickOn("OK"))
+        Assert.Equal({"Setup Screen File invalid format - file deleted"}, seen)
+        Assert.False(File.Exists(strFolder & "/Data/SAG4_Setup.txt"))
+        frm.Close()
+    End Sub
+
+End Class
