@@ -8,9 +8,12 @@ Public Class GameSetupTests
         frm.txtNoOfButtons.Text = "3"
         frm.txtGameTime.Text = "2"
         frm.txtSpeed.Text = "4"
-        frm.dgv2.Rows(2).Cells(2).Value = "l"
-        frm.dgv2.Rows(2).Cells(3).Value = "70"
-        frm.dgv2.Rows(2).Cells(6).Value = "5"
+        frm.chkUseColor.Checked = True
+        frm.btnColor.BackColor = Color.White
+        frm.dgv2.Rows(2).Cells(1).Style.BackColor = Color.Green
+        For intCol As Integer = 2 To 7
+            frm.dgv2.Rows(2).Cells(intCol).Value = {"l", "70", "60", "20", "5", "1"}(intCol - 2)
+        Next
         frm.btnOK.PerformClick()
 
         Dim strLine As String = File.ReadAllText(strFolder & "/Data/SAG4_Setup.txt")
