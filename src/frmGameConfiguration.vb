@@ -59,7 +59,7 @@ Public Class frmGameConfiguration
                     ' The path is restored only if the file still exists. Otherwise the tag stays
                     ' empty.
                     If File.Exists(foo(5)) Then
-                        img = Image.FromFile(foo(5))
+                        img = ReadImage(foo(5))
                         ' The picture is shrunk to the 50x50 preview size.
                         pbImage.Image = ResizeImage(img, 50, 50)
                         pbImage.Tag = foo(5)
@@ -154,7 +154,7 @@ Public Class frmGameConfiguration
         pbImage.Tag = strAlternateImageFileName
 
         If pbImage.Tag <> "" Then
-            Dim img As Image = Image.FromFile(strAlternateImageFileName)
+            Dim img As Image = ReadImage(strAlternateImageFileName)
             pbImage.Image = ResizeImage(img, 50, 50)
         End If
 
@@ -362,7 +362,6 @@ Public Class frmGameConfiguration
     Private Sub btnSelectFile_Click(sender As Object, e As EventArgs) Handles btnSelectFile.Click
 
         Dim ofdResult As DialogResult
-        Dim foo() As String
         Dim strFileNameOnly As String
         Dim img As Image
 
@@ -382,10 +381,8 @@ Public Class frmGameConfiguration
 
             If ofdResult = DialogResult.OK Then
 
-                ' Get only the filename part 
-                foo = Split(ofd1.FileName, "\")
                 ' Keep only the file name so the picture is stored under the Pictures folder.
-                strFileNameOnly = foo(foo.Length - 1)
+                strFileNameOnly = Path.GetFileName(ofd1.FileName)
 
                 ' If a file with the same name is already in Pictures, it is used as is and is not
                 ' overwritten by the chosen file.
@@ -399,7 +396,7 @@ Public Class frmGameConfiguration
 
                 ' Create an image from file pictures shown in picturebox
 
-                img = Image.FromFile(glbStorageFolder & "\Pictures\" & strFileNameOnly)
+                img = ReadImage(glbStorageFolder & "\Pictures\" & strFileNameOnly)
 
                 ' Send image to picturebox resized
 

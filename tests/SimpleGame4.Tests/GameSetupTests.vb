@@ -3,6 +3,7 @@ Public Class GameSetupTests
     <Fact>
     Public Sub OkSavesTheSetupLineThatIsLoadedBack()
         Dim strFolder As String = NewStorageFolder()
+        strAlternateImageFileName = ""
         Dim frm As New frmGameConfiguration
         frm.Show()
         frm.txtNoOfButtons.Text = "3"
@@ -66,6 +67,28 @@ Public Class GameSetupTests
         Assert.Equal({"Setup Screen File invalid format - file deleted"}, seen)
         Assert.False(File.Exists(strFolder & "/Data/SAG4_Setup.txt"))
         frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub APictureSavedInTheSetupShowsInThePreviewAndInLookFor()
+        Dim strFolder As String = NewStorageFolder()
+        Dim strPicture As String = strFolder & "\Pictures\look.jpg"
+        Using bmp As New Bitmap(30, 20)
+            bmp.Save(strFolder & "/Pictures/look.jpg", Imaging.ImageFormat.Jpeg)
+        End Using
+        File.WriteAllText(strFolder & "/Data/SAG4_Setup.txt", "1,1,1,False,-1," & strPicture & "," & String.Concat(Enumerable.Repeat("1;-65536;S;60;5;5;1;1:", 15)) & ",")
+
+        ReadSetupFile()
+        Dim setup As New frmGameConfiguration
+        setup.Show()
+        Assert.Equal(strPicture, setup.pbImage.Tag)
+        Assert.Equal(New Size(50, 50), setup.pbImage.Image.Size)
+        setup.Close()
+
+        Dim lookFor As New frmLookFor
+        lookFor.Show()
+        Assert.Equal(New Size(30, 20), lookFor.RoundButton1.Image.Size)
+        lookFor.Close()
     End Sub
 
 End Class
