@@ -48,6 +48,11 @@ Module Dialogs
         Return glbStorageFolder
     End Function
 
+    ''' <summary>Writes a setup line of these first six fields and 15 rows of small buttons into the storage folder.</summary>
+    Sub WriteSetupLine(ByVal strFirstFields As String)
+        File.WriteAllText(glbStorageFolder & "/Data/SAG4_Setup.txt", strFirstFields & "," & String.Concat(Enumerable.Repeat("1;-65536;S;60;5;5;1;1:", 15)) & ",")
+    End Sub
+
     ''' <summary>The settings of a computer that has never run the program.</summary>
     Sub ClearRegistration()
         SaveSetting("SimpleGame4", "Rego", "RegoKey", "")

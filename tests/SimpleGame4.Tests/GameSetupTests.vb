@@ -76,7 +76,7 @@ Public Class GameSetupTests
         Using bmp As New Bitmap(30, 20)
             bmp.Save(strFolder & "/Pictures/look.jpg", Imaging.ImageFormat.Jpeg)
         End Using
-        File.WriteAllText(strFolder & "/Data/SAG4_Setup.txt", "1,1,1,False,-1," & strPicture & "," & String.Concat(Enumerable.Repeat("1;-65536;S;60;5;5;1;1:", 15)) & ",")
+        WriteSetupLine("1,1,1,False,-1," & strPicture)
 
         ReadSetupFile()
         Dim setup As New frmGameConfiguration

@@ -5,11 +5,16 @@ Public Class MainScreenTests
         SaveSetting("SimpleGame4", "Rego", "RegoKey", Calculate_Registration_Key())
         SaveSetting("SimpleGame4", "Config", "Folder", NewStorageFolder())
         Dim frm As New frmMain
-        Answering(Sub()
-                      frm.Show()
-                      Application.DoEvents()
-                  End Sub, ClickOn("Ok"))
+        ShowMainScreen(frm, ClickOn("Ok"))
         Return frm
+    End Function
+
+    ''' <summary>Shows the main screen until its start, Look For included, is over.</summary>
+    Private Function ShowMainScreen(ByVal frm As frmMain, ByVal ParamArray answers() As Action(Of Form)) As List(Of String)
+        Return Answering(Sub()
+                             frm.Show()
+                             Application.DoEvents()
+                         End Sub, answers)
     End Function
 
     ''' <summary>Starts a game of one button that changes after 2 ticks for 3, standing still.</summary>
@@ -29,16 +34,13 @@ Public Class MainScreenTests
     Public Sub FirstStartOpensTheMainScreenWithTheFolderAndSetupRead()
         ClearRegistration()
         Dim strFolder As String = NewStorageFolder()
-        File.WriteAllText(strFolder & "/Data/SAG4_Setup.txt", "4,3,2,True,-1,," & String.Concat(Enumerable.Repeat("1;-65536;S;60;5;5;1;1:", 15)) & ",")
+        WriteSetupLine("4,3,2,True,-1,")
         SaveSetting("SimpleGame4", "Config", "Folder", strFolder)
         Directory.Delete(strFolder & "/Pictures")
         glbStorageFolder = ""
 
         Dim frm As New frmMain
-        Dim seen = Answering(Sub()
-                                 frm.Show()
-                                 Application.DoEvents()
-                             End Sub, ClickOn("No"), ClickOn("OK"), ClickOn("Ok"))
+        Dim seen = ShowMainScreen(frm, ClickOn("No"), ClickOn("OK"), ClickOn("Ok"))
 
         Assert.Equal(3, seen.Count)
         Assert.Equal("frmLookFor", seen(2))
