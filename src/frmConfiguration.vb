@@ -84,18 +84,19 @@ Public Class frmConfiguration
     End Sub
 
     ''' <summary>
-    ''' Runs however the form closes, Cancel included; an unwritable folder ends the whole program.
+    ''' Runs however the form closes, Cancel included; it checks the storage folder in use, not a
+    ''' discarded one in the box, and an unwritable folder ends the whole program.
     ''' </summary>
     Private Sub frmConfiguration_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
         If blnPassword Then
-            If Not Directory.Exists(txtStorageFolder.Text) Then
-                MsgBox("File storage folder must exist. Folder " + txtStorageFolder.Text + " does not exist")
+            If Not Directory.Exists(glbStorageFolder) Then
+                MsgBox("File storage folder must exist. Folder " + glbStorageFolder + " does not exist")
                 Return
             End If
 
             Try
                 Dim objStreamWriter As StreamWriter
-                objStreamWriter = New StreamWriter(txtStorageFolder.Text + "\test.txt", False)
+                objStreamWriter = New StreamWriter(glbStorageFolder + "\test.txt", False)
                 objStreamWriter.Close()
             Catch ex As Exception
                 MsgBox("Nominated storage folder does not have write permissions." + vbCrLf + "Select another folder or correct by changing the permissions")

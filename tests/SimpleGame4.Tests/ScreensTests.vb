@@ -15,6 +15,13 @@ Public Class ScreensTests
         Assert.Equal(strNew, glbStorageFolder)
         Assert.True(File.Exists(strNew & "/Data/SAG4_Results.txt"))
         Assert.Equal(strNew, GetSetting("SimpleGame4", "Config", "Folder"))
+
+        ' Cancel drops a typed folder that can't be written to, and the program goes on.
+        frm = New frmConfiguration
+        frm.Show()
+        frm.txtStorageFolder.Text = "/proc"
+        Assert.Empty(Answering(Sub() frm.btnCancel.PerformClick()))
+        Assert.Equal(strNew, glbStorageFolder)
     End Sub
 
     <Fact>
