@@ -54,7 +54,7 @@ Module GeneralModule
         If Not File.Exists(strFileName) Then Exit Sub
 
         Dim fileReader As New StreamReader(strFileName)
-        Dim foo() As String = Split(fileReader.ReadLine(), ",")
+        Dim foo() As String = SplitSetupLine(fileReader.ReadLine())
         fileReader.Close()
         If foo.Length <> 8 Then Exit Sub
 
@@ -82,6 +82,16 @@ Module GeneralModule
             buttons(intCtr).st_direction = New Point(baz(6), baz(7))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Splits the setup line on its commas into its 8 fields; the commas of a picture path (field 5)
+    ''' stay in that field.
+    ''' </summary>
+    Function SplitSetupLine(ByVal s As String) As String()
+        Dim foo() As String = Split(s, ",")
+        If foo.Length <= 8 Then Return foo
+        Return foo.Take(5).Concat({Join(foo.Skip(5).Take(foo.Length - 7).ToArray(), ",")}).Concat(foo.Skip(foo.Length - 2)).ToArray()
+    End Function
 
     ''' <summary>
     ''' Reads a picture through a stream, which opens a path written with backslashes under Mono too.

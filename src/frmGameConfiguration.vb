@@ -37,7 +37,7 @@ Public Class frmGameConfiguration
 
 
             If s IsNot Nothing Then
-                foo = Split(s, ",")
+                foo = SplitSetupLine(s)
 
 
                 ' The saved line ends with a comma, so a valid file always splits into 8 fields
@@ -62,6 +62,7 @@ Public Class frmGameConfiguration
                         img = ReadImage(foo(5))
                         ' The picture is shrunk to the 50x50 preview size.
                         pbImage.Image = ResizeImage(img, 50, 50)
+                        img.Dispose()
                         pbImage.Tag = foo(5)
                     End If
 
@@ -156,6 +157,7 @@ Public Class frmGameConfiguration
         If pbImage.Tag <> "" Then
             Dim img As Image = ReadImage(strAlternateImageFileName)
             pbImage.Image = ResizeImage(img, 50, 50)
+            img.Dispose()
         End If
 
     End Sub
@@ -236,6 +238,19 @@ Public Class frmGameConfiguration
             End If
 
         Next intCtr
+
+        ' The game values are checked too, so that nothing is saved or set when one is not a number.
+        If IsNumeric(txtNoOfButtons.Text) = False Then
+            strErrs = strErrs & "Number of buttons must be numeric" & vbNewLine
+        End If
+
+        If IsNumeric(txtGameTime.Text) = False Then
+            strErrs = strErrs & "Time of game must be numeric" & vbNewLine
+        End If
+
+        If IsNumeric(txtSpeed.Text) = False Then
+            strErrs = strErrs & "Speed must be numeric" & vbNewLine
+        End If
 
         ' At least one background is needed, either the colour or a picture.
         If chkUseColor.Checked = False And pbImage.Tag = "" Then
@@ -327,21 +342,24 @@ Public Class frmGameConfiguration
 
     End Sub
 
-    Private Sub dgv2_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgv2.CellLeave
+    Private Sub dgv2_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles dgv2.CellValidating
 
-        If e.RowIndex >= 0 And e.RowIndex <= 14 Then
+        ' Leaving the grid for Cancel is not held up by the size check.
+        If e.RowIndex >= 0 And e.RowIndex <= 14 And ActiveControl IsNot btnCancel Then
             Select Case e.ColumnIndex
                 Case Is = 2
 
                     dgv2.Rows(e.RowIndex).Cells(2).Value = UCase(dgv2.Rows(e.RowIndex).Cells(2).Value)
 
-                    If dgv2.Rows(e.RowIndex).Cells(2).Value = "S" Or dgv2.Rows(e.RowIndex).Cells(2).Value = "M" Or dgv2.Rows(e.RowIndex).Cells(2).Value = "L" Then
+                    ' The check reads the typed size, which is not yet in the cell.
+                    Dim strSize As String = UCase(e.FormattedValue)
+                    If strSize = "S" Or strSize = "M" Or strSize = "L" Then
                     Else
                         ' A blank size is accepted when leaving the cell, but OK still rejects it.
-                        If Trim(CStr(dgv2.Rows(e.RowIndex).Cells(2).Value)) <> "" Then
+                        If Trim(strSize) <> "" Then
                             MsgBox("if changing then button size can only be S, M or L")
-                            ' This returns the cursor to the bad size cell.
-                            dgv2.CurrentCell = Me.dgv2.Rows(e.RowIndex).Cells(2)
+                            ' This keeps the cursor in the bad size cell.
+                            e.Cancel = True
                         End If
                     End If
 
@@ -401,6 +419,7 @@ Public Class frmGameConfiguration
                 ' Send image to picturebox resized
 
                 pbImage.Image = ResizeImage(img, 50, 50)
+                img.Dispose()
 
             Else
                 pbImage.Image = Nothing

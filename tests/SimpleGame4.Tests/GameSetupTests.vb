@@ -45,12 +45,30 @@ Public Class GameSetupTests
         frm.Show()
         frm.dgv2.Rows(0).Cells(2).Value = "Q"
         frm.dgv2.Rows(4).Cells(3).Value = "0"
+        frm.txtSpeed.Text = "fast"
 
         Dim seen = Answering(Sub() frm.btnOK.PerformClick(), ClickOn("OK"))
 
         Assert.Contains("Row 1 Button size is incorrect", seen(0))
         Assert.Contains("Row 5 Timer interval must not be zero", seen(0))
+        Assert.Contains("Speed must be numeric", seen(0))
         Assert.False(File.Exists(strFolder & "/Data/SAG4_Setup.txt"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ATypedBadSizeIsReportedAndKeepsTheCursorInItsCell()
+        NewStorageFolder()
+        Dim frm As New frmGameConfiguration
+        frm.Show()
+        frm.dgv2.CurrentCell = frm.dgv2.Rows(0).Cells(2)
+        frm.dgv2.BeginEdit(True)
+        frm.dgv2.EditingControl.Text = "x"
+
+        Dim seen = Answering(Sub() frm.dgv2.CurrentCell = frm.dgv2.Rows(1).Cells(2), ClickOn("OK"))
+
+        Assert.Equal({"if changing then button size can only be S, M or L"}, seen)
+        Assert.Equal(0, frm.dgv2.CurrentCell.RowIndex)
         frm.Close()
     End Sub
 
@@ -72,15 +90,15 @@ Public Class GameSetupTests
     <Fact>
     Public Sub APictureSavedInTheSetupShowsInThePreviewAndInLookFor()
         Dim strFolder As String = NewStorageFolder()
-        Dim strPicture As String = strFolder & "\Pictures\look.jpg"
+        Dim strPicture As String = strFolder & "\Pictures\look, 2.jpg"
         Using bmp As New Bitmap(30, 20)
-            bmp.Save(strFolder & "/Pictures/look.jpg", Imaging.ImageFormat.Jpeg)
+            bmp.Save(strFolder & "/Pictures/look, 2.jpg", Imaging.ImageFormat.Jpeg)
         End Using
         WriteSetupLine("1,1,1,False,-1," & strPicture)
 
         ReadSetupFile()
         Dim setup As New frmGameConfiguration
-        setup.Show()
+        Assert.Empty(Answering(Sub() setup.Show()))
         Assert.Equal(strPicture, setup.pbImage.Tag)
         Assert.Equal(New Size(50, 50), setup.pbImage.Image.Size)
         setup.Close()
