@@ -58,7 +58,8 @@ Public Class frmGameResults
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
 
         Dim intLoop As Integer = 0
-        Dim intNoButtons As Integer = txtNoOfButtons.Text
+        ' The rows that the grid was filled with, whatever the box now says.
+        Dim intNoButtons As Integer = intNoOfButtons
         Dim intAvgInterval As Integer = 0
         Dim intAvgDirX As Integer = 0
         Dim intAvgDirY As Integer = 0
@@ -67,6 +68,8 @@ Public Class frmGameResults
         Dim strPlayer As String = "Not Given"
 
         strPlayer = InputBox("Nominate a name or leave blank", "Players name", "Not Given")
+        ' A comma would end the name field of the comma-separated line.
+        strPlayer = Replace(strPlayer, ",", " ")
 
 
         ' Calculate total of fields
@@ -90,18 +93,17 @@ Public Class frmGameResults
         ' Ok we have totals so now write them to a text file
         Try
             ' Passing true indicates you wish to append to file
-            Dim outputFile As New System.IO.StreamWriter(glbStorageFolder & "\Data\SAG4_Results.txt", True)
-            ' Each record ends with a trailing comma before the line break. The fields are:
-            ' player, buttons, minutes, speed, changes, clicks, interval, X, Y.
-            Dim strTmp As String
+            Using outputFile As New System.IO.StreamWriter(glbStorageFolder & "\Data\SAG4_Results.txt", True)
+                ' Each record ends with a trailing comma before the line break. The fields are:
+                ' player, buttons, minutes, speed, changes, clicks, interval, X, Y.
+                Dim strTmp As String
 
-            ' Build data line for file
-            strTmp = strPlayer & "," & txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & intVal2 & "," & intValue & "," & intAvgInterval & "," & intAvgDirX & "," & intAvgDirY & "," & vbCrLf
+                ' Build data line for file
+                strTmp = strPlayer & "," & txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & intVal2 & "," & intValue & "," & intAvgInterval & "," & intAvgDirX & "," & intAvgDirY & "," & vbCrLf
 
-            ' Save line to file
-            outputFile.Write(strTmp)
-            outputFile.Close()
-            outputFile = Nothing
+                ' Save line to file
+                outputFile.Write(strTmp)
+            End Using
             ' The form closes only after a successful write. On error it stays open so saving can
             ' be retried.
             Me.Close()

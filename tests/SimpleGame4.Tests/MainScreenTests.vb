@@ -154,4 +154,21 @@ Public Class MainScreenTests
         past.Close()
     End Sub
 
+    <Fact>
+    Public Sub SaveSumsTheGridsRowsWhateverTheButtonCountBoxSays()
+        Dim strFolder As String = NewStorageFolder()
+        intNoOfButtons = 1
+        buttons(0).st_NoOfColorChanges = 4
+        buttons(0).st_SuccessfullClicks = 2
+        buttons(0).st_TmrInterval = 50
+        buttons(0).st_direction = New Point(3, 1)
+        Dim frm As New frmGameResults
+        frm.Show()
+        frm.txtNoOfButtons.Text = "5"
+
+        Answering(Sub() frm.btnSave.PerformClick(), ClickOn("OK"))
+
+        Assert.EndsWith(",4,2,50,3,1," & vbCrLf, File.ReadAllText(strFolder & "/Data/SAG4_Results.txt"))
+    End Sub
+
 End Class
