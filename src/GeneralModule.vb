@@ -54,32 +54,32 @@ Module GeneralModule
         If Not File.Exists(strFileName) Then Exit Sub
 
         Dim fileReader As New StreamReader(strFileName)
-        Dim foo() As String = SplitSetupLine(fileReader.ReadLine())
+        Dim strFields() As String = SplitSetupLine(fileReader.ReadLine())
         fileReader.Close()
-        If foo.Length <> 8 Then Exit Sub
+        If strFields.Length <> 8 Then Exit Sub
 
-        intNoOfButtons = foo(0)
-        intTimeOfGame = foo(1)
-        intSpeed = foo(2)
-        blnUseColor = foo(3)
-        clrBackColor = Color.FromArgb(foo(4))
-        If File.Exists(foo(5)) Then
-            strAlternateImageFileName = foo(5)
-            imgAlternateImage(1) = ReadImage(foo(5))
+        intNoOfButtons = strFields(0)
+        intTimeOfGame = strFields(1)
+        intSpeed = strFields(2)
+        blnUseColor = strFields(3)
+        clrBackColor = Color.FromArgb(strFields(4))
+        If File.Exists(strFields(5)) Then
+            strAlternateImageFileName = strFields(5)
+            imgAlternateImage(1) = ReadImage(strFields(5))
         Else
             strAlternateImageFileName = ""
             imgAlternateImage(1) = Nothing
         End If
 
-        Dim bar() As String = Split(foo(6), ":")
+        Dim strRows() As String = Split(strFields(6), ":")
         For intCtr As Integer = 0 To 14
-            Dim baz() As String = Split(bar(intCtr), ";")
-            buttons(intCtr).st_BackColor = Color.FromArgb(baz(1))
-            buttons(intCtr).st_Size = baz(2)
-            buttons(intCtr).st_TmrInterval = baz(3)
-            buttons(intCtr).st_ChangeColor = baz(4)
-            buttons(intCtr).st_ChangeColorFor = baz(5)
-            buttons(intCtr).st_direction = New Point(baz(6), baz(7))
+            Dim strRowFields() As String = Split(strRows(intCtr), ";")
+            buttons(intCtr).st_BackColor = Color.FromArgb(strRowFields(1))
+            buttons(intCtr).st_Size = strRowFields(2)
+            buttons(intCtr).st_TmrInterval = strRowFields(3)
+            buttons(intCtr).st_ChangeColor = strRowFields(4)
+            buttons(intCtr).st_ChangeColorFor = strRowFields(5)
+            buttons(intCtr).st_direction = New Point(strRowFields(6), strRowFields(7))
         Next
     End Sub
 
@@ -88,9 +88,9 @@ Module GeneralModule
     ''' stay in that field.
     ''' </summary>
     Function SplitSetupLine(ByVal s As String) As String()
-        Dim foo() As String = Split(s, ",")
-        If foo.Length <= 8 Then Return foo
-        Return foo.Take(5).Concat({Join(foo.Skip(5).Take(foo.Length - 7).ToArray(), ",")}).Concat(foo.Skip(foo.Length - 2)).ToArray()
+        Dim strFields() As String = Split(s, ",")
+        If strFields.Length <= 8 Then Return strFields
+        Return strFields.Take(5).Concat({Join(strFields.Skip(5).Take(strFields.Length - 7).ToArray(), ",")}).Concat(strFields.Skip(strFields.Length - 2)).ToArray()
     End Function
 
     ''' <summary>

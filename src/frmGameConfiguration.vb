@@ -14,9 +14,9 @@ Public Class frmGameConfiguration
 
     Private Sub LoadConfigFile()
 
-        Dim foo() As String
-        Dim bar() As String
-        Dim baz() As String
+        Dim strFields() As String
+        Dim strRows() As String
+        Dim strRowFields() As String
         Dim intCtr As Integer
         Dim s As String
         Dim img As Image
@@ -37,33 +37,33 @@ Public Class frmGameConfiguration
 
 
             If s IsNot Nothing Then
-                foo = SplitSetupLine(s)
+                strFields = SplitSetupLine(s)
 
 
                 ' The saved line ends with a comma, so a valid file always splits into 8 fields
                 ' with the last one empty. For example "3,2,1,True,-1,,<buttons>," gives 8.
-                If foo.Length <> 8 Then
+                If strFields.Length <> 8 Then
                     MsgBox("Setup Screen File invalid format - file deleted")
                     ' Deleting the file makes the next load use Setup_Initial_State.
                     File.Delete(glbStorageFolder & "\Data\SAG4_Setup.txt")
                 Else
                     'Update the screen
-                    Me.txtNoOfButtons.Text = foo(0)
-                    Me.txtGameTime.Text = foo(1)
-                    Me.txtSpeed.Text = foo(2)
+                    Me.txtNoOfButtons.Text = strFields(0)
+                    Me.txtGameTime.Text = strFields(1)
+                    Me.txtSpeed.Text = strFields(2)
                     ' The saved "True" or "False" text converts straight to the Boolean.
-                    Me.chkUseColor.Checked = foo(3)
+                    Me.chkUseColor.Checked = strFields(3)
                     ' The stored signed ARGB value is turned back into a colour.
-                    Me.btnColor.BackColor = Color.FromArgb(foo(4))
+                    Me.btnColor.BackColor = Color.FromArgb(strFields(4))
 
                     ' The path is restored only if the file still exists. Otherwise the tag stays
                     ' empty.
-                    If File.Exists(foo(5)) Then
-                        img = ReadImage(foo(5))
+                    If File.Exists(strFields(5)) Then
+                        img = ReadImage(strFields(5))
                         ' The picture is shrunk to the 50x50 preview size.
                         pbImage.Image = ResizeImage(img, 50, 50)
                         img.Dispose()
-                        pbImage.Tag = foo(5)
+                        pbImage.Tag = strFields(5)
                     End If
 
                     'LOAD THE DATAGRID WITH EACH ROW
@@ -76,23 +76,23 @@ Public Class frmGameConfiguration
                     Next intCtr
 
                     'Decode info for each button 
-                    bar = Split(foo(6), ":")
+                    strRows = Split(strFields(6), ":")
                     For intCtr = 0 To 14
-                        baz = Split(bar(intCtr), ";")
-                        ' baz(0) holds the saved row number but is not read. The number is rebuilt
+                        strRowFields = Split(strRows(intCtr), ";")
+                        ' strRowFields(0) holds the saved row number but is not read. The number is rebuilt
                         ' from the loop counter instead.
                         dgv2.Rows(intCtr).Cells(0).Value = (intCtr + 1).ToString
-                        dgv2.Rows(intCtr).Cells(1).Style.BackColor = Color.FromArgb(baz(1))
-                        dgv2.Rows(intCtr).Cells(2).Value = baz(2)
-                        dgv2.Rows(intCtr).Cells(3).Value = baz(3)
-                        dgv2.Rows(intCtr).Cells(4).Value = baz(4)
-                        dgv2.Rows(intCtr).Cells(5).Value = baz(5)
-                        dgv2.Rows(intCtr).Cells(6).Value = baz(6)
-                        dgv2.Rows(intCtr).Cells(7).Value = baz(7)
+                        dgv2.Rows(intCtr).Cells(1).Style.BackColor = Color.FromArgb(strRowFields(1))
+                        dgv2.Rows(intCtr).Cells(2).Value = strRowFields(2)
+                        dgv2.Rows(intCtr).Cells(3).Value = strRowFields(3)
+                        dgv2.Rows(intCtr).Cells(4).Value = strRowFields(4)
+                        dgv2.Rows(intCtr).Cells(5).Value = strRowFields(5)
+                        dgv2.Rows(intCtr).Cells(6).Value = strRowFields(6)
+                        dgv2.Rows(intCtr).Cells(7).Value = strRowFields(7)
                     Next intCtr
 
                 End If
-                foo = Nothing
+                strFields = Nothing
             End If
         Else
             ' With no saved file, the screen is filled from the current global settings.
