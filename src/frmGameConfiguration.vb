@@ -102,7 +102,7 @@ Public Class frmGameConfiguration
     End Sub
     Private Sub Setup_Initial_State()
 
-        Dim intDirX As Integer = 0
+        Dim intDirection As Integer = 0
 
         'This initial form load assumes no setup text file in data folder
 
@@ -128,18 +128,18 @@ Public Class frmGameConfiguration
             dgv2.Rows(intCounter).Cells(3).Value = buttons(intCounter).st_TmrInterval
             dgv2.Rows(intCounter).Cells(4).Value = buttons(intCounter).st_ChangeColor
             dgv2.Rows(intCounter).Cells(5).Value = buttons(intCounter).st_ChangeColorFor
-            intDirX = buttons(intCounter).st_direction.X
+            intDirection = buttons(intCounter).st_direction.X
             ' The grid shows only the size of each direction. For example, -3 is shown as 3.
-            If intDirX < 0 Then
-                intDirX = intDirX * -1
+            If intDirection < 0 Then
+                intDirection = intDirection * -1
             End If
-            dgv2.Rows(intCounter).Cells(6).Value = intDirX.ToString
+            dgv2.Rows(intCounter).Cells(6).Value = intDirection.ToString
 
-            intDirX = buttons(intCounter).st_direction.Y
-            If intDirX < 0 Then
-                intDirX = intDirX * -1
+            intDirection = buttons(intCounter).st_direction.Y
+            If intDirection < 0 Then
+                intDirection = intDirection * -1
             End If
-            dgv2.Rows(intCounter).Cells(7).Value = intDirX.ToString
+            dgv2.Rows(intCounter).Cells(7).Value = intDirection.ToString
         Next intCounter
 
         btnColor.BackColor = clrBackColor
@@ -273,7 +273,7 @@ Public Class frmGameConfiguration
 
             ' The field order here must match the indices read back in LoadConfigFile. The colour
             ' is stored as a signed ARGB integer, so White is saved as -1.
-            Dim NumberOfButtons As String = txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & chkUseColor.Checked.ToString & "," & btnColor.BackColor.ToArgb().ToString & "," & pbImage.Tag & ","
+            Dim strSetupLine As String = txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & chkUseColor.Checked.ToString & "," & btnColor.BackColor.ToArgb().ToString & "," & pbImage.Tag & ","
 
 
             'Loop through each row on the grid combine each columns values with ; and add ":" after the last column then after finsihed ADD "," to signify end of data
@@ -283,14 +283,14 @@ Public Class frmGameConfiguration
                 ' Each row is number;argb;size;interval;change;changeFor;dirX;dirY followed by
                 ' ":". Fifteen rows give 16 pieces when split on ":", and only the first 15 are
                 ' read.
-                NumberOfButtons = NumberOfButtons & (dgv2.Rows(intCtr).Cells(0).Value.ToString & ";" & dgv2.Rows(intCtr).Cells(1).Style.BackColor.ToArgb.ToString & ";" & dgv2.Rows(intCtr).Cells(2).Value & ";" & dgv2.Rows(intCtr).Cells(3).Value & ";" & dgv2.Rows(intCtr).Cells(4).Value & ";" & dgv2.Rows(intCtr).Cells(5).Value & ";" & dgv2.Rows(intCtr).Cells(6).Value & ";" & dgv2.Rows(intCtr).Cells(7).Value & ":")
+                strSetupLine = strSetupLine & (dgv2.Rows(intCtr).Cells(0).Value.ToString & ";" & dgv2.Rows(intCtr).Cells(1).Style.BackColor.ToArgb.ToString & ";" & dgv2.Rows(intCtr).Cells(2).Value & ";" & dgv2.Rows(intCtr).Cells(3).Value & ";" & dgv2.Rows(intCtr).Cells(4).Value & ";" & dgv2.Rows(intCtr).Cells(5).Value & ";" & dgv2.Rows(intCtr).Cells(6).Value & ";" & dgv2.Rows(intCtr).Cells(7).Value & ":")
             Next intCtr
             ' This trailing comma supplies the empty eighth field that the loader's length check
             ' expects.
-            NumberOfButtons = NumberOfButtons & ","
+            strSetupLine = strSetupLine & ","
 
             'Write a line of text.
-            fileWriter.Write(NumberOfButtons)
+            fileWriter.Write(strSetupLine)
             'Close the file.
             fileWriter.Close()
 
