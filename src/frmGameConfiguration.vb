@@ -301,7 +301,7 @@ Public Class frmGameConfiguration
             intNoOfButtons = txtNoOfButtons.Text
             intSpeed = txtSpeed.Text
             intTimeOfGame = txtGameTime.Text
-            blnUseColor = chkUseColor.Checked.ToString
+            blnUseColor = chkUseColor.Checked
 
             ' The form closes only after a successful save.
             Close()
