@@ -63,8 +63,8 @@ Public Class frmGameResults
         Dim intAvgInterval As Integer = 0
         Dim intAvgDirX As Integer = 0
         Dim intAvgDirY As Integer = 0
-        Dim intValue As Integer = 0
-        Dim intVal2 As Integer = 0
+        Dim intTotalClicks As Integer = 0
+        Dim intTotalChanges As Integer = 0
         Dim strPlayer As String = "Not Given"
 
         strPlayer = InputBox("Nominate a name or leave blank", "Players name", "Not Given")
@@ -76,8 +76,8 @@ Public Class frmGameResults
         For intLoop = 0 To intNoButtons - 1
             ' These sums read back the grid cells rather than buttons(), so the saved line matches
             ' what is on screen.
-            intVal2 += dgv2.Rows(intLoop).Cells(2).Value
-            intValue += dgv2.Rows(intLoop).Cells(3).Value
+            intTotalChanges += dgv2.Rows(intLoop).Cells(2).Value
+            intTotalClicks += dgv2.Rows(intLoop).Cells(3).Value
             intAvgInterval += dgv2.Rows(intLoop).Cells(4).Value
             intAvgDirX += dgv2.Rows(intLoop).Cells(5).Value
             intAvgDirY += dgv2.Rows(intLoop).Cells(6).Value
@@ -99,7 +99,7 @@ Public Class frmGameResults
                 Dim strTmp As String
 
                 ' Build data line for file
-                strTmp = strPlayer & "," & txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & intVal2 & "," & intValue & "," & intAvgInterval & "," & intAvgDirX & "," & intAvgDirY & "," & vbCrLf
+                strTmp = strPlayer & "," & txtNoOfButtons.Text & "," & txtGameTime.Text & "," & txtSpeed.Text & "," & intTotalChanges & "," & intTotalClicks & "," & intAvgInterval & "," & intAvgDirX & "," & intAvgDirY & "," & vbCrLf
 
                 ' Save line to file
                 outputFile.Write(strTmp)
