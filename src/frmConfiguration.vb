@@ -61,9 +61,9 @@ Public Class frmConfiguration
             Dim strDataFolder As String = glbStorageFolder + "\Data"
             ' Created first so the copy below has a destination.
             If Not Directory.Exists(strDataFolder) Then
-                Directory.CreateDirectory((strDataFolder))
+                Directory.CreateDirectory(strDataFolder)
             End If
-            CopyFilesOnlyWithWildCard((strOriginalStorageFolder + "\Data\"), "*.*", glbStorageFolder + "\Data")
+            CopyFilesOnlyWithWildCard(strOriginalStorageFolder + "\Data\", "*.*", glbStorageFolder + "\Data")
 
             Try
                 Dim objStreamWriter As StreamWriter
